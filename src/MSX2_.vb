@@ -17,10 +17,14 @@ Public Class MSX2_
     Dim editeur As String
     Dim annee As String
     Dim nbdisques As String
+    Dim nomficconf As String
     Sub New()
+        Me.New(".\MSX 2+\00index.txt")
+    End Sub
+    Sub New(ByVal fichier As String)
         InitializeComponent()
 
-        Dim nomficconf As String = "D:\PERSONNEL\Telech\MSX 2+\00index.txt"
+        nomficconf = fichier
 
         Try
 
@@ -100,6 +104,10 @@ Public Class MSX2_
             TextBox4.Text = tableau(i - 1, 4)
 
         End If
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        sauvegarder_jeu(nomficconf, TextBox5.Text)
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click

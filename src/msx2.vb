@@ -47,14 +47,14 @@ Public Class msx2
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         MSX2_rom = True
         msx2_disk = False
-        fichier = "D:\PERSONNEL\Telech\MSX 2\Roms MSX2\00index.txt"
+        fichier = ".\MSX 2\Roms MSX2\00index.txt"
         lecture_msx()
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         MSX2_rom = False
         msx2_disk = True
-        fichier = "D:\PERSONNEL\Telech\MSX 2\Disk\00index.txt"
+        fichier = ".\MSX 2\Disk\00index.txt"
         lecture_msx()
     End Sub
 
@@ -143,7 +143,7 @@ Public Class msx2
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-
+        sauvegarder_jeu(fichier, TextBox5.Text)
     End Sub
 
     Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
