@@ -9,9 +9,9 @@ Partial Public Class Essais
     <TestCase("Button4", "", "Ys III|Seed of Dragon|Laydock 2", "Seed of Dragon|Riverhill Soft|1990|3|SEEDDRAG.DSK")>
     <TestCase("Button1", "", "Fray|Illusion City|Princess Maker", "Illusion City|Micro Cabin|1991|6|ILLUSION.DSK")>
     Public Sub Un_catalogue_liste_ses_jeux_et_montre_le_choisi(boutonMenu As String, bouton As String, titres As String, details As String)
-        Assert.IsNull(Cliquer(NouveauMenu(), boutonMenu))
-        Dim f As Form = Fenetre()
-        If bouton <> "" Then Assert.IsNull(Cliquer(f, bouton))
+        Dim message As String = Nothing
+        Dim f As Form = Ouvrir(boutonMenu, bouton, message)
+        Assert.IsNull(message)
 
         Dim liste As String() = titres.Split("|"c)
         Dim attendus As String() = details.Split("|"c)
@@ -26,9 +26,7 @@ Partial Public Class Essais
     Public Sub Un_titre_en_double_montre_sa_premiere_ligne(boutonMenu As String, bouton As String, chemin As String)
         Dim lignes As String() = Exemple(chemin)
         Dossier(chemin, lignes(0), lignes(1), lignes(2), "COPIE" & lignes(2).Substring(5))
-        Cliquer(NouveauMenu(), boutonMenu)
-        Dim f As Form = Fenetre()
-        If bouton <> "" Then Cliquer(f, bouton)
+        Dim f As Form = Ouvrir(boutonMenu, bouton)
 
         Assert.AreEqual(2, Titres(f).Length)
         Assert.AreEqual(lignes(2).Substring(0, 5), Details(f, 1)(4).Substring(0, 5))
@@ -38,9 +36,7 @@ Partial Public Class Essais
     <TestCase("Button5", "Button6", "Manic Miner|Jet Set Willy|Boulder Dash")>
     <TestCase("Button3", "Button5", "Snatcher|SD Snatcher")>
     Public Sub Un_second_catalogue_remplace_le_premier(boutonMenu As String, bouton As String, titres As String)
-        Cliquer(NouveauMenu(), boutonMenu)
-        Dim f As Form = Fenetre()
-        Cliquer(f, "Button4")
+        Dim f As Form = Ouvrir(boutonMenu, "Button4")
         Cliquer(f, bouton)
 
         Assert.AreEqual(titres.Split("|"c), Outils.Titres(f))
@@ -58,9 +54,8 @@ Partial Public Class Essais
     Public Sub Un_index_illisible_montre_le_message(boutonMenu As String, bouton As String, chemin As String, court As Boolean)
         Dim lignes As String() = Exemple(chemin)
         If court Then Dossier(chemin, lignes(0), lignes(1), lignes(2), "COURT") Else Dossier("")
-        Dim texte As String = Cliquer(NouveauMenu(), boutonMenu)
-        Dim f As Form = Fenetre()
-        If bouton <> "" Then texte = Cliquer(f, bouton)
+        Dim texte As String = Nothing
+        Dim f As Form = Ouvrir(boutonMenu, bouton, texte)
 
         StringAssert.EndsWith(": .\" & chemin.Replace("/", "\"), texte)
         Assert.AreEqual(If(court, 1, 0), Titres(f).Length)

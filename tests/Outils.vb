@@ -49,6 +49,15 @@ Module Outils
         Return Application.OpenForms.Cast(Of Form)().Last(Function(f) Not TypeOf f Is main)
     End Function
 
+    ' Ouvre une fenêtre de catalogue par le bouton du menu, puis lit le catalogue de son bouton, quand
+    ' il est donné ; message rend le texte d'un message montré en chemin, ou Nothing.
+    Function Ouvrir(boutonMenu As String, bouton As String, Optional ByRef message As String = Nothing) As Form
+        message = Cliquer(NouveauMenu(), boutonMenu)
+        Dim f As Form = Fenetre()
+        If bouton <> "" Then message = If(Cliquer(f, bouton), message)
+        Return f
+    End Function
+
     Function Titres(f As Form) As String()
         Return CType(f.Controls("ListBox1"), ListBox).Items.Cast(Of String)().Select(Function(t) t.Trim()).ToArray()
     End Function

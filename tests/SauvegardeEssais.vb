@@ -6,9 +6,7 @@ Partial Public Class Essais
     <TestCase("Button4", "", "MSX 2+/00index.txt")>
     Public Sub Sauvegarder_copie_le_jeu_choisi(boutonMenu As String, bouton As String, chemin As String)
         Dim racine As String = Dossier(chemin, Exemple(chemin))
-        Cliquer(NouveauMenu(), boutonMenu)
-        Dim f As Form = Fenetre()
-        If bouton <> "" Then Cliquer(f, bouton)
+        Dim f As Form = Ouvrir(boutonMenu, bouton)
         Dim jeu As String = Details(f, 1)(4)
         Dim octets As Byte() = {0, 77, 83, 88, 255}
         File.WriteAllBytes(Path.Combine(racine, Path.GetDirectoryName(chemin), jeu), octets)
@@ -32,9 +30,7 @@ Partial Public Class Essais
     ' donne le chemin.
     <Test>
     Public Sub Sauvegarder_sans_fichier_montre_le_message()
-        Cliquer(NouveauMenu(), "Button5")
-        Dim f As Form = Fenetre()
-        Cliquer(f, "Button4")
+        Dim f As Form = Ouvrir("Button5", "Button4")
 
         StringAssert.Contains("Roms MSX1", Cliquer(f, "Button3"))
         Details(f, 0)
