@@ -15,10 +15,10 @@ Public Class Msx
         Dim n As Integer = 0
         Dim trouve As Boolean = False
 
-        ' Scans rows 0 to nbposte and stops at the first matching title, so duplicate titles
-        ' always show the first row's details.
+        ' Scans rows 0 to nbposte and stops at the selected row, so duplicate titles each show
+        ' their own details.
         Do While trouve = False And n < nbposte + 1
-            If tableau(n, 1) = ListBox1.Text Then
+            If n = ListBox1.SelectedIndex Then
                 trouve = True
             End If
             n = n + 1
@@ -72,10 +72,11 @@ Public Class Msx
         Dim ligne As String
 
         ListBox1.Items.Clear()
+        Dim fileReader As System.IO.StreamReader = Nothing
 
         Try
 
-            Dim fileReader As New System.IO.StreamReader(fichier)
+            fileReader = New System.IO.StreamReader(fichier)
             ' The first two lines of each index file are headers and are skipped.
             ligne = fileReader.ReadLine
             ligne = fileReader.ReadLine
@@ -130,10 +131,13 @@ Public Class Msx
             fileReader.Close()
 
         Catch ex As Exception
+            nbposte = i - 1
             MsgBox("Une erreur est survenue au cours de l'accès en lecture du fichier de configuration du logiciel." & vbNewLine & vbNewLine & "Veuillez vérifier l'emplacement : " & fichier, MsgBoxStyle.Critical, "Errueur lors e l'ouverture du fichier conf...")
 
             ' traiter l'erreur
 
+        Finally
+            If fileReader IsNot Nothing Then fileReader.Close()
         End Try
 
 

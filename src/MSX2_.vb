@@ -8,10 +8,10 @@ Public Class MSX2_
     Dim nbposte As Integer
 
     ''' <summary>
-    ''' Indexes run 0 to 500, so at most 501 games; a longer index throws and the catch below
+    ''' Indexes run 0 to 2000, so at most 2001 games; a longer index throws and the catch below
     ''' reports it as a read error.
     ''' </summary>
-    Dim tableau(500, 5) As String
+    Dim tableau(2000, 5) As String
     Dim nomfichier As String
     Dim nomdujeu As String
     Dim editeur As String
@@ -25,11 +25,12 @@ Public Class MSX2_
         InitializeComponent()
 
         nomficconf = fichier
+        Dim streamLecture As System.IO.StreamReader = Nothing
 
         Try
 
             ' On ouvre le fichier de configuration en lecture et on crée un objet manipulable à partir de celui-ci
-            Dim streamLecture As New System.IO.StreamReader(nomficconf)
+            streamLecture = New System.IO.StreamReader(nomficconf)
             Dim ligne As String
 
             ' On lit les deux premières lignes, qui concernent l'en-tête
@@ -83,6 +84,8 @@ Public Class MSX2_
             ' On interrompt le traitement dans une boite de dialogue
             MsgBox("Une erreur est survenue au cours de l'accès en lecture du fichier de configuration du logiciel." + vbNewLine + _
                    vbNewLine + "Veuillez vérifier l'emplacement : " + nomficconf, MsgBoxStyle.Critical, "Errueur lors e l'ouverture du fichier conf...")
+        Finally
+            If streamLecture IsNot Nothing Then streamLecture.Close()
         End Try
 
     End Sub
@@ -90,13 +93,13 @@ Public Class MSX2_
         Dim i As Integer = 0
         Dim trouve As Boolean = False
         Do While (trouve = False And i < nbposte + 1)
-            If (tableau(i, 1) = ListBox1.Text) Then
+            If (i = ListBox1.SelectedIndex) Then
                 trouve = True
             End If
             i = i + 1
         Loop
         If (trouve) Then
-            ' i has already moved past the match. With duplicate titles the first row always wins.
+            ' i has already moved past the selected row.
             TextBox1.Text = tableau(i - 1, 1)
             TextBox5.Text = tableau(i - 1, 0)
             TextBox2.Text = tableau(i - 1, 2)

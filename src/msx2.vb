@@ -3,7 +3,7 @@ Public Class msx2
     Dim nbposte As Integer
 
     'Déclarations pour lecture du fichier
-    Dim tableau(500, 5) As String
+    Dim tableau(2000, 5) As String
 
     Dim nomfichier, nomdujeu, editeur, annee, nbdisques, fichier As String
     Dim MSX2_rom, msx2_disk As Boolean
@@ -22,10 +22,9 @@ Public Class msx2
         pointeur = 0
         JEUTrouve = False
 
-        ' Only the first row whose title matches is shown, so duplicate titles always show the
-        ' first entry.
+        ' Only the selected row is shown, so duplicate titles each show their own entry.
         Do While Not (JEUTrouve) And pointeur < nbposte + 1
-            If tableau(pointeur, 1) = ListBox1.Text Then
+            If pointeur = ListBox1.SelectedIndex Then
                 JEUTrouve = True
             End If
             pointeur = pointeur + 1
@@ -65,10 +64,11 @@ Public Class msx2
         ' Rows are overwritten from 0 on each read rather than cleared, so the search stays within
         ' nbposte.
         ListBox1.Items.Clear()
+        Dim MonStreamReader As System.IO.StreamReader = Nothing
 
         'Lecture fichier select MSX
         Try
-            Dim MonStreamReader As New System.IO.StreamReader(fichier)
+            MonStreamReader = New System.IO.StreamReader(fichier)
 
             PTR_texte = MonStreamReader.ReadLine()  ' 1 ère ligne (titre) = ignoré
             PTR_texte = MonStreamReader.ReadLine()  ' 2 ème ligne (entête) = ignoré
@@ -110,7 +110,7 @@ Public Class msx2
                         nbdisques = PTR_texte.Substring(88, 1)
                     End If
 
-                    ' tableau rows run 0 to 500, so at most 501 games fit.
+                    ' tableau rows run 0 to 2000, so at most 2001 games fit.
                     tableau(nbr_jeux, 0) = nomfichier
                     tableau(nbr_jeux, 1) = nomdujeu
                     tableau(nbr_jeux, 2) = editeur
@@ -130,7 +130,10 @@ Public Class msx2
 
             MonStreamReader.Close()
         Catch Exept As Exception
+            nbposte = nbr_jeux - 1
             MsgBox("Une erreur est survenue au cours de l'accès en lecture du fichier de configuration du logiciel." & vbCrLf & vbCrLf & "Veuillez vérifier l'emplacement : " & fichier, MsgBoxStyle.Critical, "Errueur lors e l'ouverture du fichier conf...")
+        Finally
+            If MonStreamReader IsNot Nothing Then MonStreamReader.Close()
         End Try
     End Sub
 

@@ -19,17 +19,30 @@ Partial Public Class Essais
         Assert.AreEqual(attendus, Outils.Details(f, Array.IndexOf(liste, attendus(0))))
     End Sub
 
-    ' Deux lignes du même titre : choisir l'une ou l'autre montre la première.
+    ' Deux lignes du même titre : choisir la seconde montre la seconde.
     <TestCase("Button5", "Button4", "MSX1/Roms MSX1/00index.txt")>
     <TestCase("Button3", "Button4", "MSX 2/Roms MSX2/00index.txt")>
     <TestCase("Button4", "", "MSX 2+/00index.txt")>
-    Public Sub Un_titre_en_double_montre_sa_premiere_ligne(boutonMenu As String, bouton As String, chemin As String)
+    Public Sub Un_titre_en_double_montre_la_ligne_choisie(boutonMenu As String, bouton As String, chemin As String)
         Dim lignes As String() = Exemple(chemin)
         Dossier(chemin, lignes(0), lignes(1), lignes(2), "COPIE" & lignes(2).Substring(5))
         Dim f As Form = Ouvrir(boutonMenu, bouton)
 
         Assert.AreEqual(2, Titres(f).Length)
-        Assert.AreEqual(lignes(2).Substring(0, 5), Details(f, 1)(4).Substring(0, 5))
+        Assert.AreEqual("COPIE", Details(f, 1)(4).Substring(0, 5))
+    End Sub
+
+    ' Un index de plus de 501 jeux est lu en entier, sans message.
+    <TestCase("Button3", "Button4", "MSX 2/Roms MSX2/00index.txt")>
+    <TestCase("Button4", "", "MSX 2+/00index.txt")>
+    Public Sub Un_long_index_est_lu_en_entier(boutonMenu As String, bouton As String, chemin As String)
+        Dim lignes As String() = Exemple(chemin)
+        Dossier(chemin, lignes.Take(2).Concat(Enumerable.Repeat(lignes(2), 600)).ToArray())
+        Dim message As String = Nothing
+        Dim f As Form = Ouvrir(boutonMenu, bouton, message)
+
+        Assert.IsNull(message)
+        Assert.AreEqual(600, Titres(f).Length)
     End Sub
 
     ' Un second catalogue lu dans la même fenêtre remplace la liste et les lignes du premier.
@@ -44,7 +57,7 @@ Partial Public Class Essais
     End Sub
 
     ' Un index absent, ou une ligne trop courte pour sa mise en page : le message donne le chemin,
-    ' et les titres lus avant restent.
+    ' les titres lus avant restent et se choisissent, et l'index n'est plus tenu ouvert.
     <TestCase("Button5", "Button4", "MSX1/Roms MSX1/00index.txt", False)>
     <TestCase("Button5", "Button4", "MSX1/Roms MSX1/00index.txt", True)>
     <TestCase("Button3", "Button4", "MSX 2/Roms MSX2/00index.txt", False)>
@@ -53,11 +66,14 @@ Partial Public Class Essais
     <TestCase("Button4", "", "MSX 2+/00index.txt", True)>
     Public Sub Un_index_illisible_montre_le_message(boutonMenu As String, bouton As String, chemin As String, court As Boolean)
         Dim lignes As String() = Exemple(chemin)
-        If court Then Dossier(chemin, lignes(0), lignes(1), lignes(2), "COURT") Else Dossier("")
+        If court Then Dossier(chemin, lignes(0), lignes(1), lignes(2), lignes(3), "COURT") Else Dossier("")
         Dim texte As String = Nothing
         Dim f As Form = Ouvrir(boutonMenu, bouton, texte)
 
         StringAssert.EndsWith(": .\" & chemin.Replace("/", "\"), texte)
-        Assert.AreEqual(If(court, 1, 0), Titres(f).Length)
+        Assert.AreEqual(If(court, 2, 0), Titres(f).Length)
+        If Not court Then Return
+        Assert.AreEqual(Titres(f)(1), Details(f, 1)(0))
+        File.WriteAllText(chemin, "")
     End Sub
 End Class
