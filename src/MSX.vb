@@ -124,19 +124,16 @@ Public Class Msx
                 End If
 
             Loop Until ligne = ""
-            ' Index of the last row, or -1 when nothing was read. Older rows beyond it are left in
-            ' tableau but never searched.
-            nbposte = i - 1
-
-            fileReader.Close()
 
         Catch ex As Exception
-            nbposte = i - 1
             MsgBox("Une erreur est survenue au cours de l'accès en lecture du fichier de configuration du logiciel." & vbNewLine & vbNewLine & "Veuillez vérifier l'emplacement : " & fichier, MsgBoxStyle.Critical, "Errueur lors e l'ouverture du fichier conf...")
 
             ' traiter l'erreur
 
         Finally
+            ' Index of the last row, or -1 when nothing was read. Older rows beyond it are left in
+            ' tableau but never searched.
+            nbposte = i - 1
             If fileReader IsNot Nothing Then fileReader.Close()
         End Try
 

@@ -76,8 +76,6 @@ Public Class MSX2_
                     Exit Do
                 End If
             Loop
-            ' On s'occupe d'appeler la méthode Close puisqu'elle libère des ressources systèmes
-            streamLecture.Close()
 
         Catch exc As Exception
             ' Une erreur est survenue lors de l'accès en lecture du fichier
@@ -85,6 +83,7 @@ Public Class MSX2_
             MsgBox("Une erreur est survenue au cours de l'accès en lecture du fichier de configuration du logiciel." + vbNewLine + _
                    vbNewLine + "Veuillez vérifier l'emplacement : " + nomficconf, MsgBoxStyle.Critical, "Errueur lors e l'ouverture du fichier conf...")
         Finally
+            ' On s'occupe d'appeler la méthode Close puisqu'elle libère des ressources systèmes
             If streamLecture IsNot Nothing Then streamLecture.Close()
         End Try
 

@@ -124,15 +124,12 @@ Public Class msx2
                 End If
 
             Loop Until PTR_texte = ""
+        Catch Exept As Exception
+            MsgBox("Une erreur est survenue au cours de l'accès en lecture du fichier de configuration du logiciel." & vbCrLf & vbCrLf & "Veuillez vérifier l'emplacement : " & fichier, MsgBoxStyle.Critical, "Errueur lors e l'ouverture du fichier conf...")
+        Finally
             ' nbposte is the last filled row index, so -1 when no game was read, and then the
             ' search loop never runs.
             nbposte = nbr_jeux - 1
-
-            MonStreamReader.Close()
-        Catch Exept As Exception
-            nbposte = nbr_jeux - 1
-            MsgBox("Une erreur est survenue au cours de l'accès en lecture du fichier de configuration du logiciel." & vbCrLf & vbCrLf & "Veuillez vérifier l'emplacement : " & fichier, MsgBoxStyle.Critical, "Errueur lors e l'ouverture du fichier conf...")
-        Finally
             If MonStreamReader IsNot Nothing Then MonStreamReader.Close()
         End Try
     End Sub
